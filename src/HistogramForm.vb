@@ -1,0 +1,21 @@
+''' <summary>
+''' Shows one measurement's brightness histogram in a Histogram control that fills the form.
+''' </summary>
+Public Class HistogramForm
+    Public Measurement As RadiantCommon.MeasurementBase
+
+
+
+    Private Sub HistogramForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+
+    End Sub
+
+    Private Sub HistogramForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub RixSection1_PrintFormEvent(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        End Sub
+
+End Class

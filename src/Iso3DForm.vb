@@ -1,0 +1,16 @@
+''' <summary>
+''' Hosts the three-dimensional IsoPlot control, docked to fill the form, for one measurement.
+''' </summary>
+Public Class Iso3DForm
+    Public Measurement As RadiantCommon.MeasurementBase
+    Private mMeasurementID As Integer
+
+    Private Sub IsoPlot3dForm_FormClosed(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+
+    End Sub
+
+    Private Sub IsoPlot3dForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+
+    End Sub
+End Class

@@ -1,0 +1,74 @@
+Friend NotInheritable Class SplashScreen1
+
+    Private mAboutBox As Boolean
+
+    Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        ' Stop first so the tick fires once; otherwise closing and the registration window would
+        ' repeat on every interval.
+        Timer1.Stop()
+        OKButton_Click(sender, e)
+        CheckForBuildInfo()
+
+
+    End Sub
+
+    'Added to determine when to start the reg screen dialog - which in turn starts the delayed progress screen.
+    Private Function IsFormOpen() As Boolean
+        'We're a little different than in the RC_Design environment, since we actually have open another form while
+        '  our dialog is open. Check for 1 form only open (so this dialog is open).
+        If Application.OpenForms.Count() >= 1 Then
+            Return True
+        Else
+            Return False
+        End If
+    End Function
+
+    Public Property AboutBox() As Boolean
+        Get
+            Return mAboutBox
+        End Get
+        Set(ByVal value As Boolean)
+            mAboutBox = value
+        End Set
+    End Property
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        MyClass.Close()
+        'If we're not the action form, start the action near the top-left, but only if we're not already open.
+        If Not IsFormOpen() Then
+            Dim frm As Form = FormReg1
+            With frm
+                ' Manual is required for Left and Top to take effect; other start positions
+                ' reposition the form when shown.
+                .StartPosition = FormStartPosition.Manual
+                .TopLevel = True
+                .Left = 10
+                .Top = 10
+                .Show()
+            End With
+
+        End If
+    End Sub
+
+    Private Sub CheckForBuildInfo()
+        Dim strPath As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
+        Dim strPathBin As String = strPath
+
+        ' Build.txt is looked for in the parent of the executable's folder: bin\App.exe gives
+        ' bin\..\Build.txt. The button stays disabled when it is absent.
+        btnBuildInfo.Enabled = System.IO.File.Exists(strPathBin & "\..\Build.txt")
+    End Sub
+    Private Sub btnBuildInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuildInfo.Click
+        Dim strPath As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
+        Dim strPathBin As String = strPath
+        ' Same path as CheckForBuildInfo; opens the file with its associated program, and fails if
+        ' it was removed after the check.
+        System.Diagnostics.Process.Start(strPathBin & "\..\Build.txt")
+    End Sub
+
+End Class

@@ -1,0 +1,26 @@
+Imports RadiantCommon
+Public Class XSectionForm
+
+    Public Measurement As RadiantCommon.MeasurementBase
+    Public MeasurementImageScaling As String
+
+    Private Sub XSectionForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    End Sub
+
+
+    Private Sub XSectionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+
+    End Sub
+
+    Private Sub RixSection1_VDSizeChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ' Measurement must be assigned before this runs, or reading its header fails. The draw
+        ' list is rebuilt from the measurement's file name and then redrawn.
+        Dim DrawList As RadiantCommon.rvsXSection.VDListInfo = RvsXSection1.GetVDsForDrawList(Measurement.Header.FileName())
+        RvsXSection1.RefreshRIXG(DrawList)
+    End Sub
+
+    Private Sub RixSection1_PrintFormEvent(ByVal sender As Object, ByVal e As EventArgs)
+
+    End Sub
+End Class

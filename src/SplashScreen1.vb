@@ -3,7 +3,13 @@ Friend NotInheritable Class SplashScreen1
     Private mAboutBox As Boolean
 
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ApplicationTitle.Text = My.Application.Info.Title
+        Version.Text = "Version " & My.Application.Info.Version.ToString()
+        Copyright.Text = My.Application.Info.Copyright
+        ' The splash screen closes itself by its timer; the About box waits for OK.
+        OKButton.Visible = mAboutBox
+        Timer1.Enabled = Not mAboutBox
+        CheckForBuildInfo()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

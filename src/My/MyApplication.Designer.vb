@@ -22,6 +22,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateSplashScreen()
+            Me.SplashScreen = Global.TrueTestUI.SplashScreen1
         End Sub
     End Class
 End Namespace

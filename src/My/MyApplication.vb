@@ -6,9 +6,10 @@ Namespace My
 
         Public Shared Property MainFormLoadingComplete() As Boolean
             Get
-                Return True
+                Return _MainFormLoadingComplete
             End Get
             Set(value As Boolean)
+                _MainFormLoadingComplete = value
             End Set
         End Property
 
@@ -17,17 +18,22 @@ Namespace My
         ''' False ends the application before the main form is created.
         ''' </summary>
         Protected Overrides Function OnInitialize(commandLineArgs As System.Collections.ObjectModel.ReadOnlyCollection(Of String)) As Boolean
-            Return True
+            Return MyBase.OnInitialize(commandLineArgs)
         End Function
 
-        Private Sub MyApplication_Startup(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs)
+        Private Sub MyApplication_Startup(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
         End Sub
 
-        Private Sub MyApplication_UnhandledException(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs)
+        Private Sub MyApplication_UnhandledException(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
+            e.ExitApplication = Not IsCausedByHideSplashScreen(e.Exception)
         End Sub
 
+        ''' <summary>
+        ''' True for the exception that the framework throws when it hides a splash screen that its
+        ''' own timer has already closed.
+        ''' </summary>
         Private Function IsCausedByHideSplashScreen(ex As Exception) As Boolean
-            Return True
+            Return ex.StackTrace IsNot Nothing AndAlso ex.StackTrace.Contains("HideSplashScreen")
         End Function
 
     End Class

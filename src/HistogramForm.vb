@@ -7,15 +7,17 @@ Public Class HistogramForm
 
 
     Private Sub HistogramForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
-
+        Histogram1.Measurement = Nothing
     End Sub
 
     Private Sub HistogramForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        AddHandler Me.FormClosed, AddressOf HistogramForm_FormClosed
+        AddHandler Histogram1.PrintFormEvent, AddressOf RixSection1_PrintFormEvent
+        Histogram1.Measurement = Measurement
     End Sub
 
     Private Sub RixSection1_PrintFormEvent(ByVal sender As Object, ByVal e As System.EventArgs)
-
-        End Sub
+        PrintForm(Me)
+    End Sub
 
 End Class

@@ -6,11 +6,10 @@ Public Class Iso3DForm
     Private mMeasurementID As Integer
 
     Private Sub IsoPlot3dForm_FormClosed(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-
+        IsoPlot1.Measurement = Nothing
     End Sub
 
     Private Sub IsoPlot3dForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-
+        IsoPlot1.Measurement = Measurement
     End Sub
 End Class

@@ -5,12 +5,15 @@ Public Class XSectionForm
     Public MeasurementImageScaling As String
 
     Private Sub XSectionForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        RvsXSection1.RefreshRIXG(Nothing)
+        Measurement = Nothing
     End Sub
 
 
     Private Sub XSectionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-
+        AddHandler RvsXSection1.VDSizeChanged, AddressOf RixSection1_VDSizeChanged
+        AddHandler RvsXSection1.PrintFormEvent, AddressOf RixSection1_PrintFormEvent
+        RixSection1_VDSizeChanged(RvsXSection1, e)
     End Sub
 
     Private Sub RixSection1_VDSizeChanged(ByVal sender As Object, ByVal e As EventArgs)
@@ -21,6 +24,6 @@ Public Class XSectionForm
     End Sub
 
     Private Sub RixSection1_PrintFormEvent(ByVal sender As Object, ByVal e As EventArgs)
-
+        PrintForm(Me)
     End Sub
 End Class

@@ -114,7 +114,6 @@ Public Class MeasurementListForm
     End Sub
 
     Private Sub MeasurementTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If mLoading Then Return
         SetGrid()
         UpdateTable()
     End Sub

@@ -67,3 +67,59 @@ Friend Module TestDatabase
     End Function
 
 End Module
+
+''' <summary>Reaches the list form's controls and answers the dialogs that its jobs show.</summary>
+Friend Module FormDriver
+
+    ''' <summary>A control or component that the form declares, by its name.</summary>
+    Friend Function Member(Of T)(ByVal form As Form, ByVal name As String) As T
+        Return CType(form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(form), T)
+    End Function
+
+    Friend Sub Click(ByVal form As Form, ByVal item As String)
+        Member(Of ToolStripItem)(form, item).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Friend Sub ChooseType(ByVal list As MeasurementListForm, ByVal type As TrueTestEngine.AnalysisImageTypeEnum)
+        Member(Of ComboBox)(list, "MeasurementTypeComboBox").SelectedIndex = type
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Selects the grid rows of these measurements.</summary>
+    Friend Sub SelectRows(ByVal list As MeasurementListForm, ByVal ParamArray MeasIDs As Integer())
+        Dim grid As DataGridView = Member(Of DataGridView)(list, "MeasurementDataGridView")
+        grid.ClearSelection()
+        For Each row As DataGridViewRow In grid.Rows
+            If Not MeasIDs.Contains(CInt(row.Cells(0).Value)) Then Continue For
+            If grid.SelectedRows.Count = 0 Then grid.CurrentCell = row.Cells(0)
+            row.Selected = True
+        Next
+    End Sub
+
+    Friend Function ListedIDs(ByVal list As MeasurementListForm) As Integer()
+        Return Member(Of DataGridView)(list, "MeasurementDataGridView").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(0).Value)).ToArray()
+    End Function
+
+    ''' <summary>Runs the action on the next modal dialog once it shows; returns the texts of its controls then.</summary>
+    Friend Function Answer(ByVal action As Action(Of Form)) As Func(Of String)
+        Dim title As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                If dialog Is Nothing Then Return
+                timer.Dispose()
+                title = String.Join(" ", dialog.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                action(dialog)
+            End Sub
+        timer.Start()
+        Return Function() title
+    End Function
+
+    Friend ReadOnly Yes As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.Yes
+    Friend ReadOnly No As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.No
+    Friend ReadOnly Dismiss As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.OK
+    Friend ReadOnly OK As Action(Of Form) = Sub(d) CType(d.Controls.Find("OKButton", True)(0), Button).PerformClick()
+
+End Module

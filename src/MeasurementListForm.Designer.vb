@@ -307,6 +307,7 @@ Partial Class MeasurementListForm
         Me.MeasurementDataGridView.AllowUserToAddRows = False
         Me.MeasurementDataGridView.AllowUserToDeleteRows = False
         Me.MeasurementDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MeasIDDataGridViewTextBoxColumn, Me.ColumnDate, Me.ColumnSerialNbr, Me.ColumnPatternSetup, Me.ColumnPatternName, Me.ColumnSequence, Me.ColumnAnalysis, Me.DataGridViewTextBoxColumn1})
+        Me.MeasurementDataGridView.ContextMenuStrip = Me.ContextMenuStrip1
         Me.MeasurementDataGridView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MeasurementDataGridView.Name = "MeasurementDataGridView"
         Me.MeasurementDataGridView.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect

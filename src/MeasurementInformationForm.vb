@@ -1,6 +1,5 @@
 ''' <summary>
-''' Shows the fields of one measurement and lets its description be edited; OK saves it through
-''' the measurement list that owns the form.
+''' Shows the fields of one measurement and lets its description be edited.
 ''' </summary>
 Public Class MeasurementInformationForm
     Public Measurement As RiPMEngine.PMMeasurementF
@@ -14,7 +13,6 @@ Public Class MeasurementInformationForm
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
         Measurement.Description = DescriptionTextBox.Text
-        CType(Owner, MeasurementListForm).MeasInfoChanged(Measurement.MeasID)
         DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -216,7 +216,7 @@ Public Class MeasurementListForm
         Dim PMMeas As PMMeasurementF = SetCurrentMeasurement()
         If PMMeas Is Nothing Then Return
         Using frm As New MeasurementInformationForm With {.Measurement = PMMeas}
-            frm.ShowDialog(Me)
+            If frm.ShowDialog(Me) = DialogResult.OK Then MeasInfoChanged(PMMeas.MeasID)
         End Using
     End Sub
 

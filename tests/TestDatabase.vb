@@ -120,6 +120,7 @@ Friend Module FormDriver
     Friend ReadOnly Yes As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.Yes
     Friend ReadOnly No As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.No
     Friend ReadOnly Dismiss As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.OK
+    Friend ReadOnly OpenFile As Action(Of Form) = Sub(d) d.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Open").PerformClick()
     Friend ReadOnly OK As Action(Of Form) = Sub(d) CType(d.Controls.Find("OKButton", True)(0), Button).PerformClick()
 
 End Module

@@ -11,4 +11,27 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SplashScreenClosesByItsTimer()
+        Dim splash As New SplashScreen1()
+        splash.Show()
+        Assert.False(splash.Controls("OKButton").Visible)
+        Dim shown As Date = Now
+        While Not splash.IsDisposed AndAlso Now < shown.AddSeconds(10)
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.True(splash.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub AboutBoxShowsTheProgramAndClosesOnOK()
+        Using main As TrueTestMDIForm = StartMainWindow()
+            Dim shown As Func(Of String) = Answer(OK)
+            main.AboutToolStripMenuItem.PerformClick()
+            Assert.Contains("TrueTestUI Version 1.0.0.0", shown())
+            Assert.Empty(Application.OpenForms.OfType(Of SplashScreen1)())
+        End Using
+    End Sub
+
 End Class

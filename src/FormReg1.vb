@@ -1,5 +1,5 @@
 ''' <summary>
-''' The registration window that SplashScreen1 shows when it closes with no other form open.
+''' The registration window that SplashScreen1 shows when it closes and this window is not already open.
 ''' </summary>
 Public Class FormReg1
     Inherits Form

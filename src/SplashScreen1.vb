@@ -26,8 +26,8 @@ Friend NotInheritable Class SplashScreen1
     'Added to determine when to start the reg screen dialog - which in turn starts the delayed progress screen.
     Private Function IsFormOpen() As Boolean
         'We're a little different than in the RC_Design environment, since we actually have open another form while
-        '  our dialog is open. Check for 1 form only open (so this dialog is open).
-        If Application.OpenForms.Count() >= 1 Then
+        '  our dialog is open. Check for the registration form only, not for any open form.
+        If Application.OpenForms.OfType(Of FormReg1)().Count() >= 1 Then
             Return True
         Else
             Return False

@@ -8,6 +8,8 @@ Public Class StartTests
             Assert.Equal(FormWindowState.Maximized, list.WindowState)
             Assert.Equal(main.DatabaseFileName, RiPMEngine.MeasurementDataSet.DatabaseFile)
             Assert.True(Global.TrueTestUI.My.MyApplication.MainFormLoadingComplete)
+            main.Close()
+            Assert.True(list.IsDisposed)
         End Using
     End Sub
 
@@ -22,6 +24,7 @@ Public Class StartTests
             Threading.Thread.Sleep(50)
         End While
         Assert.True(splash.IsDisposed)
+        Application.OpenForms.OfType(Of FormReg1)().Single().Close()
     End Sub
 
     <Fact>
@@ -31,6 +34,8 @@ Public Class StartTests
             main.AboutToolStripMenuItem.PerformClick()
             Assert.Contains("TrueTestUI Version 1.0.0.0", shown())
             Assert.Empty(Application.OpenForms.OfType(Of SplashScreen1)())
+            ' With the main window open, closing the About box still shows the registration form.
+            Application.OpenForms.OfType(Of FormReg1)().Single().Close()
         End Using
     End Sub
 

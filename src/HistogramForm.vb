@@ -12,11 +12,11 @@ Public Class HistogramForm
 
     Private Sub HistogramForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler Me.FormClosed, AddressOf HistogramForm_FormClosed
-        AddHandler Histogram1.PrintFormEvent, AddressOf RixSection1_PrintFormEvent
+        AddHandler Histogram1.PrintFormEvent, AddressOf Histogram1_PrintFormEvent
         Histogram1.Measurement = Measurement
     End Sub
 
-    Private Sub RixSection1_PrintFormEvent(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Histogram1_PrintFormEvent(ByVal sender As Object, ByVal e As System.EventArgs)
         PrintForm(Me)
     End Sub
 

@@ -11,19 +11,19 @@ Public Class XSectionForm
 
 
     Private Sub XSectionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AddHandler RvsXSection1.VDSizeChanged, AddressOf RixSection1_VDSizeChanged
-        AddHandler RvsXSection1.PrintFormEvent, AddressOf RixSection1_PrintFormEvent
-        RixSection1_VDSizeChanged(RvsXSection1, e)
+        AddHandler RvsXSection1.VDSizeChanged, AddressOf RvsXSection1_VDSizeChanged
+        AddHandler RvsXSection1.PrintFormEvent, AddressOf RvsXSection1_PrintFormEvent
+        RvsXSection1_VDSizeChanged(RvsXSection1, e)
     End Sub
 
-    Private Sub RixSection1_VDSizeChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RvsXSection1_VDSizeChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' Measurement must be assigned before this runs, or reading its header fails. The draw
         ' list is rebuilt from the measurement's file name and then redrawn.
         Dim DrawList As RadiantCommon.rvsXSection.VDListInfo = RvsXSection1.GetVDsForDrawList(Measurement.Header.FileName())
         RvsXSection1.RefreshRIXG(DrawList)
     End Sub
 
-    Private Sub RixSection1_PrintFormEvent(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RvsXSection1_PrintFormEvent(ByVal sender As Object, ByVal e As EventArgs)
         PrintForm(Me)
     End Sub
 End Class

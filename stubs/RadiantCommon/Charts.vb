@@ -72,7 +72,7 @@ Namespace RadiantCommon
     Public Class IsoPlot2dCtl
         Inherits ChartControl
 
-        Public Event PrintForm As EventHandler
+        Public Shadows Event PrintForm As EventHandler
         Public Const LevelCount As Integer = 8
         Public Property Levels As Integer(,)
 

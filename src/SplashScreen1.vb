@@ -27,11 +27,7 @@ Friend NotInheritable Class SplashScreen1
     Private Function IsFormOpen() As Boolean
         'We're a little different than in the RC_Design environment, since we actually have open another form while
         '  our dialog is open. Check for the registration form only, not for any open form.
-        If Application.OpenForms.OfType(Of FormReg1)().Count() >= 1 Then
-            Return True
-        Else
-            Return False
-        End If
+        Return Application.OpenForms.OfType(Of FormReg1)().Any()
     End Function
 
     Public Property AboutBox() As Boolean
@@ -44,11 +40,10 @@ Friend NotInheritable Class SplashScreen1
     End Property
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
-        MyClass.Close()
-        'If we're not the action form, start the action near the top-left, but only if we're not already open.
+        Close()
+        'Show the registration window near the top-left, but only if it is not already open.
         If Not IsFormOpen() Then
-            Dim frm As Form = FormReg1
-            With frm
+            With FormReg1
                 ' Manual is required for Left and Top to take effect; other start positions
                 ' reposition the form when shown.
                 .StartPosition = FormStartPosition.Manual
@@ -63,18 +58,16 @@ Friend NotInheritable Class SplashScreen1
 
     Private Sub CheckForBuildInfo()
         Dim strPath As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
-        Dim strPathBin As String = strPath
 
         ' Build.txt is looked for in the parent of the executable's folder: bin\App.exe gives
         ' bin\..\Build.txt. The button stays disabled when it is absent.
-        btnBuildInfo.Enabled = System.IO.File.Exists(strPathBin & "\..\Build.txt")
+        btnBuildInfo.Enabled = System.IO.File.Exists(strPath & "\..\Build.txt")
     End Sub
     Private Sub btnBuildInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuildInfo.Click
         Dim strPath As String = IO.Path.GetDirectoryName(Application.ExecutablePath)
-        Dim strPathBin As String = strPath
         ' Same path as CheckForBuildInfo; opens the file with its associated program, and fails if
         ' it was removed after the check.
-        System.Diagnostics.Process.Start(strPathBin & "\..\Build.txt")
+        System.Diagnostics.Process.Start(strPath & "\..\Build.txt")
     End Sub
 
 End Class

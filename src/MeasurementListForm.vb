@@ -97,7 +97,7 @@ Public Class MeasurementListForm
         AddHandler MeasurementDataGridView.ColumnWidthChanged, AddressOf MeasurementDataGridView_ColumnWidthChanged
         AddHandler AnalysisDataGridView.DoubleClick, AddressOf AnalysisDataGridView_DoubleClick
         AddHandler ToolStripMenuItem10.Click, AddressOf AnalysisDataGridView_DoubleClick
-        AddHandler MeasInfoToolStripButton.Click, AddressOf NotesToolStripButton_Click
+        AddHandler MeasInfoToolStripButton.Click, AddressOf MeasInfoToolStripButton_Click
         SetGrid()
         UpdateTable()
         mLoading = False
@@ -208,7 +208,7 @@ Public Class MeasurementListForm
         ShowImage(PMMeas, My.Resources.BitmapString & " - " & PMMeas.Header.FileName() & " (" & IScalName & ")")
     End Sub
 
-    Private Sub NotesToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MeasurementInformationToolStripMenuItem.Click
+    Private Sub MeasInfoToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MeasurementInformationToolStripMenuItem.Click
         OpenMeasurementInformationForm()
     End Sub
 
